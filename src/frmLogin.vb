@@ -1,0 +1,154 @@
+Imports System.IO
+Imports System.IO.Ports
+Imports System.Net
+Imports System.IO.Compression
+
+Public Class frmLogin
+    Dim codUser As String = ""
+    Dim flag As Boolean = True
+
+
+    Public Sub f()
+
+        Dim webL As WebClient = New WebClient
+        Dim dc As WebClient = New WebClient
+
+
+        Dim versione As String = webL.DownloadString("http://updates.vendor.example/app/Public/Update.txt")
+        If Not versione.Contains("2.0.0") Then
+            If MessageBox.Show("New update available ! Do you want to install it ?", "VALDEVIO - CyriNia", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                Try
+
+                    If File.Exists(".\ValdevioCyriNiaSetup.msi") Then
+                        File.Delete(".\ValdevioCyriNiaSetup.msi")
+                    End If
+
+
+                    dc.DownloadFile("http://updates.vendor.example/app/Public/ValdevioCyriNiaSetup.zip", "ValdevioCyriNiaSetup.zip")
+
+                    Dim zipPath As String = ".\ValdevioCyriNiaSetup.zip"
+                    Dim extractPath As String = ".\"
+                    ZipFile.ExtractToDirectory(zipPath, extractPath)
+
+                    Dim ClickOnceProcess As Process = New Process
+                    ClickOnceProcess.StartInfo.FileName = "msiexec"
+                    ClickOnceProcess.StartInfo.Arguments = String.Format("/i ValdevioCyriNiaSetup.msi")
+                    Me.Close()
+                    ClickOnceProcess.Start()
+                Catch ex As Exception
+
+                End Try
+            End If
+        End If
+
+
+    End Sub
+
+    Private Sub LoadImagesIntoCache(ByVal folderPath As String)
+        Dim files As String() = Directory.GetFiles(folderPath)
+        For Each imageFile As String In files
+            Dim filePath As String = Path.GetFileName(imageFile)
+            Dim img As Image = Image.FromFile(imageFile)
+            ImageCache.AddToCache(filePath, img)
+        Next
+    End Sub
+
+    Private Sub frmLogin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        f()
+        Dim sqlC As SQLBaseRepository = New SQLBaseRepository
+        txtUserPin.Focus()
+
+        Dim idMaquinaStr As String = ConnectionHelper.GetRegistryValue("SOFTWARE\\CybeZo\\Valdevio", "IdMaquina")
+        GlobalVariables._idMaquina = CInt(idMaquinaStr)
+
+        Dim IpImagemStr As String = ConnectionHelper.GetRegistryValue("SOFTWARE\\CybeZo\\Valdevio", "IpImagem")
+        GlobalVariables.IpImagem = IpImagemStr
+
+        Dim portaComStr As String = ConnectionHelper.GetRegistryValue("SOFTWARE\\CybeZo\\Valdevio", "portaCOM")
+        GlobalVariables.portaCOM = portaComStr
+
+
+
+
+        'Abrir a porta serial
+        If GlobalVariables.isStart Then
+            GlobalVariables.isStart = False
+            Dim portName As String = portaComStr
+            Dim baudRate As Integer = 9600
+            Dim dataBits As Integer = 8
+            Dim serialParity As Parity = Parity.None
+            Dim serialStopBits As StopBits = StopBits.One
+
+            If MaqComunicacao.OpenSerialPort(portName, baudRate, dataBits, serialParity, serialStopBits) Then
+
+            End If
+        End If
+
+    End Sub
+    Public Sub Button_Click(sender As Object, e As EventArgs) Handles btn00.Click, btn09.Click, btn08.Click, btn07.Click, btn06.Click, btn05.Click, btn04.Click, btn03.Click, btn02.Click, btn01.Click
+
+        Dim clickedButton As DevExpress.XtraEditors.SimpleButton = TryCast(sender, DevExpress.XtraEditors.SimpleButton)
+        Dim buttonValue As String = clickedButton.[Text]
+        codUser += buttonValue
+        StoreValueAndChangeLabelColors(codUser)
+    End Sub
+    Private Sub StoreValueAndChangeLabelColors(ByVal value As String)
+        Dim getValue As String = value.Trim
+
+        If flag Then
+            txtUserPin.Text = value
+        Else
+            txtUserPass.Text = value
+        End If
+
+    End Sub
+    Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
+        Try
+            If Not flag And txtUserPass.Text = "" Then
+                flag = True
+                codUser = txtUserPin.Text
+            End If
+
+            codUser = codUser.Remove(codUser.Length - 1)
+            StoreValueAndChangeLabelColors(codUser)
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub btnReset_Click(sender As Object, e As EventArgs) Handles btnReset.Click
+        txtUserPin.Text = ""
+        txtUserPass.Text = ""
+        codUser = ""
+        flag = True
+        StoreValueAndChangeLabelColors(codUser)
+    End Sub
+
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        If flag Then
+            txtUserPass.Focus()
+            flag = False
+            codUser = ""
+        End If
+
+        If txtUserPass.Text <> "" And txtUserPin.Text <> "" Then
+            Dim logFunctions As LoginFunctions = New LoginFunctions
+            Dim logStatus As Boolean = logFunctions.checkLoginCredentials(Convert.ToInt32(txtUserPin.Text), Convert.ToInt32(txtUserPass.Text))
+            If logStatus Then
+
+                Dim form_main As FormMainMenu = New FormMainMenu
+                form_main.Show()
+                Me.Hide()
+
+            Else
+                txtUserPin.Text = ""
+                txtUserPass.Text = ""
+                flag = True
+            End If
+
+        End If
+
+
+    End Sub
+End Class
