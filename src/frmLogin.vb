@@ -145,6 +145,7 @@ Public Class frmLogin
                 txtUserPin.Text = ""
                 txtUserPass.Text = ""
                 flag = True
+                codUser = ""
             End If
 
         End If
