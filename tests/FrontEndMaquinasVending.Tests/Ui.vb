@@ -1,8 +1,11 @@
 Imports System.Reflection
 
+' The program keeps one session and one serial port per process, so the tests run one by one.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Drives the forms as a user would: presses their keypads, raises clicks, and answers the modal
-''' dialogs that a step opens. Every test class shares one UI collection, so tests run one by one.
+''' dialogs that a step opens.
 ''' </summary>
 Public Module Ui
     ''' <summary>
@@ -108,7 +111,6 @@ End Module
 ''' <summary>
 ''' Closes every form after each test of a UI class.
 ''' </summary>
-<Collection("UI")>
 Public MustInherit Class UiTest
     Implements IDisposable
 
