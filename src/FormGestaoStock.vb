@@ -310,20 +310,22 @@ Public Class FormGestaoStock
     End Sub
 
     Private Sub txtPosicao_Click(sender As Object, e As EventArgs) Handles txtPosicao.Click
-        Dim tecladoForm As New FormTecladoNumerico()
+        Using tecladoForm As New FormTecladoNumerico()
         ' Text changes only when the keypad returns OK, so cancelling leaves the field unchanged.
         ' A new value raises TextChanged, which revalidates OK.
         If tecladoForm.ShowDialog() = DialogResult.OK Then
             txtPosicao.Text = tecladoForm.txtInput.Text
         End If
+        End Using
     End Sub
 
     Private Sub txtQtd_Click(sender As Object, e As EventArgs) Handles txtQtd.Click
-        Dim tecladoForm As New FormTecladoNumerico()
+        Using tecladoForm As New FormTecladoNumerico()
         If tecladoForm.ShowDialog() = DialogResult.OK Then
             ' As with the position, cancelling keeps the old quantity. A new value revalidates OK.
             txtQtd.Text = tecladoForm.txtInput.Text
         End If
+        End Using
     End Sub
 
 

@@ -236,7 +236,11 @@ Public Class FormMainMenu
 
                 Dim resultconfirmar As DialogResult
 
+                ' As with the admin keypad, no idle logout while the dialog asks.
+                TimerAFK.Stop()
                 resultconfirmar = formDialogconfirmar.ShowDialog
+                lastActivityTime = DateTime.Now
+                TimerAFK.Start()
                 If resultconfirmar = DialogResult.OK Then
 
 
@@ -247,6 +251,9 @@ Public Class FormMainMenu
                         Dim ctrl As Control = tlpStockUser.Controls(i)
                         tlpStockUser.Controls.Remove(ctrl)
                         ctrl.Dispose()
+                        ' Takes back the row that criarNovoPainel added for this panel.
+                        tlpStockUser.RowStyles.RemoveAt(0)
+                        tlpStockUser.RowCount -= 1
                     Next
 
                     Dim artigosUtilizador As DataTable = MainMenuFunctionsClass.getArtigosUtilizador
@@ -347,6 +354,8 @@ Public Class FormMainMenu
             If resultTeclado = DialogResult.OK Then
                 Dim valorInserido As String = formTeclado.txtInput.Text
                 If valorInserido = "" Then
+                    lastActivityTime = DateTime.Now
+                    TimerAFK.Start()
                     Exit Sub
                 End If
 

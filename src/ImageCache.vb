@@ -24,13 +24,13 @@ Public Class ImageCache
         Else
             Dim imageData As Byte() = DownloadImageData(imageUrl)
             If imageData IsNot Nothing Then
-                Using ms As New MemoryStream(imageData)
-                    Dim img As Image = Image.FromStream(ms)
-                    cachedImages.Add(imageUrl, img)
-                    Return img
-                End Using
+                ' The image reads from its stream for as long as it lives, so the stream stays open.
+                Dim ms As New MemoryStream(imageData)
+                Dim img As Image = Image.FromStream(ms)
+                cachedImages.Add(imageUrl, img)
+                Return img
             Else
-                Return Image.FromFile("D:\Projects\SampleDeveloper\Backoffice\images\artigos\no-image.png")
+                Return Image.FromFile("D:\Imagens\artigos\no-image.png")
             End If
         End If
     End Function
@@ -51,15 +51,15 @@ Public Class ImageCache
     ''' Always downloads, bypassing the cache, and returns Nothing on any error.
     ''' </summary>
     Public Shared Function GetImageFromUrl(ByVal url As String) As Image
-        Dim client As New WebClient()
+        Using client As New WebClient()
 
         Try
             Dim data As Byte() = client.DownloadData(url)
-            Using ms As New MemoryStream(data)
-                Return Image.FromStream(ms)
-            End Using
+            ' As in GetImage, the stream stays open for the image.
+            Return Image.FromStream(New MemoryStream(data))
         Catch ex As Exception
             Return Nothing
         End Try
+        End Using
     End Function
 End Class

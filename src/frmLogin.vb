@@ -10,8 +10,7 @@ Public Class frmLogin
 
     Public Sub f()
 
-        Dim webL As WebClient = New WebClient
-        Dim dc As WebClient = New WebClient
+        Using webL As WebClient = New WebClient, dc As WebClient = New WebClient
 
 
         Dim versione As String = webL.DownloadString("http://updates.vendor.example/app/Public/Update.txt")
@@ -40,7 +39,7 @@ Public Class frmLogin
                 End Try
             End If
         End If
-
+        End Using
 
     End Sub
 
@@ -54,7 +53,11 @@ Public Class frmLogin
     End Sub
 
     Private Sub frmLogin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        f()
+        ' Without an answer from the update server, the machine starts on the version it has.
+        Try
+            f()
+        Catch ex As WebException
+        End Try
         Dim sqlC As SQLBaseRepository = New SQLBaseRepository
         txtUserPin.Focus()
 

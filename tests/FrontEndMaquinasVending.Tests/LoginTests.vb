@@ -16,6 +16,19 @@ Public Class LoginTests
         Press(login, "2")
         Assert.Equal("2", login.txtUserPass.Text)
         Assert.Equal("100", login.txtUserPin.Text)
+
+        ' With no answer from the update server, the start still reads the settings.
+        Dim served = Path.Combine(Run, "www", "app", "Public", "Update.txt")
+        File.Move(served, served & ".off")
+        GlobalVariables.IpImagem = Nothing
+        Try
+            Dim offline As New frmLogin()
+            offline.Show()
+            Assert.True(offline.Visible)
+            Assert.Equal("127.0.0.1", GlobalVariables.IpImagem)
+        Finally
+            File.Move(served & ".off", served)
+        End Try
     End Sub
 
     <Fact>

@@ -35,12 +35,17 @@ Public Class MainMenuTests
         Dim menu = SignIn("100", "1234")
         Dim before = CInt(Card(menu, "Luvas de Proteção").Controls(3).Text)
         Dim slot As String = Nothing
+        Dim loggedOut = True
         OnDialog(Of FormDialogConfirmarLevantarArtigo)(Sub(dialog)
                                                           slot = dialog.PosicaoValue
                                                           Assert.Equal("Luvas de Proteção", dialog.ArtigoValue)
+                                                          ' The employee takes longer than the idle limit to confirm.
+                                                          loggedOut = WaitFor(Function() menu.IsDisposed, 10500)
                                                           dialog.btnConfirmar.PerformClick()
                                                       End Sub)
         Raise(Card(menu, "Luvas de Proteção").Controls(7), "OnClick")
+        Assert.False(loggedOut)
+        Assert.True(menu.TimerAFK.Enabled)
         Assert.Equal("1", slot)
         Assert.Equal(before - 1, CInt(Card(menu, "Luvas de Proteção").Controls(3).Text))
         Dim serialLog = Path.Combine(Run, "serial.log")
@@ -95,6 +100,11 @@ Public Class MainMenuTests
                                              Press(keypad, "9999")
                                              keypad.btnCancelar.PerformClick()
                                          End Sub)
+        Raise(menu.lblNome, "OnDoubleClick")
+        Assert.Null(Open(Of FormMenuAdmin)())
+        Assert.True(menu.TimerAFK.Enabled)
+
+        OnKeypad("")
         Raise(menu.lblNome, "OnDoubleClick")
         Assert.Null(Open(Of FormMenuAdmin)())
         Assert.True(menu.TimerAFK.Enabled)
