@@ -5,15 +5,15 @@ Imports System.IO.Compression
 
 Public Class frmLogin
     Dim codUser As String = ""
-    Dim flag As Boolean = True
+    Dim isUserPinEntry As Boolean = True
 
 
-    Public Sub f()
+    Public Sub CheckForUpdate()
 
-        Using webL As WebClient = New WebClient, dc As WebClient = New WebClient
+        Using updateClient As WebClient = New WebClient, downloadClient As WebClient = New WebClient
 
 
-        Dim versione As String = webL.DownloadString("http://updates.vendor.example/app/Public/Update.txt")
+        Dim versione As String = updateClient.DownloadString("http://updates.vendor.example/app/Public/Update.txt")
         If Not versione.Contains("2.0.0") Then
             If MessageBox.Show("New update available ! Do you want to install it ?", "VALDEVIO - CyriNia", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 Try
@@ -23,17 +23,17 @@ Public Class frmLogin
                     End If
 
 
-                    dc.DownloadFile("http://updates.vendor.example/app/Public/ValdevioCyriNiaSetup.zip", "ValdevioCyriNiaSetup.zip")
+                    downloadClient.DownloadFile("http://updates.vendor.example/app/Public/ValdevioCyriNiaSetup.zip", "ValdevioCyriNiaSetup.zip")
 
                     Dim zipPath As String = ".\ValdevioCyriNiaSetup.zip"
                     Dim extractPath As String = ".\"
                     ZipFile.ExtractToDirectory(zipPath, extractPath)
 
-                    Dim ClickOnceProcess As Process = New Process
-                    ClickOnceProcess.StartInfo.FileName = "msiexec"
-                    ClickOnceProcess.StartInfo.Arguments = String.Format("/i ValdevioCyriNiaSetup.msi")
+                    Dim installerProcess As Process = New Process
+                    installerProcess.StartInfo.FileName = "msiexec"
+                    installerProcess.StartInfo.Arguments = "/i ValdevioCyriNiaSetup.msi"
                     Me.Close()
-                    ClickOnceProcess.Start()
+                    installerProcess.Start()
                 Catch ex As Exception
 
                 End Try
@@ -55,10 +55,9 @@ Public Class frmLogin
     Private Sub frmLogin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Without an answer from the update server, the machine starts on the version it has.
         Try
-            f()
+            CheckForUpdate()
         Catch ex As WebException
         End Try
-        Dim sqlC As SQLBaseRepository = New SQLBaseRepository
         txtUserPin.Focus()
 
         Dim idMaquinaStr As String = ConnectionHelper.GetRegistryValue("SOFTWARE\\CybeZo\\Valdevio", "IdMaquina")
@@ -96,9 +95,7 @@ Public Class frmLogin
         StoreValueAndChangeLabelColors(codUser)
     End Sub
     Private Sub StoreValueAndChangeLabelColors(ByVal value As String)
-        Dim getValue As String = value.Trim
-
-        If flag Then
+        If isUserPinEntry Then
             txtUserPin.Text = value
         Else
             txtUserPass.Text = value
@@ -107,8 +104,8 @@ Public Class frmLogin
     End Sub
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         Try
-            If Not flag And txtUserPass.Text = "" Then
-                flag = True
+            If Not isUserPinEntry And txtUserPass.Text = "" Then
+                isUserPinEntry = True
                 codUser = txtUserPin.Text
             End If
 
@@ -124,14 +121,14 @@ Public Class frmLogin
         txtUserPin.Text = ""
         txtUserPass.Text = ""
         codUser = ""
-        flag = True
+        isUserPinEntry = True
         StoreValueAndChangeLabelColors(codUser)
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        If flag Then
+        If isUserPinEntry Then
             txtUserPass.Focus()
-            flag = False
+            isUserPinEntry = False
             codUser = ""
         End If
 
@@ -147,7 +144,7 @@ Public Class frmLogin
             Else
                 txtUserPin.Text = ""
                 txtUserPass.Text = ""
-                flag = True
+                isUserPinEntry = True
                 codUser = ""
             End If
 
