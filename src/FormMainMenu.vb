@@ -29,7 +29,6 @@ Public Class FormMainMenu
 
             clone = cloneLabel
         ElseIf TypeOf control Is PictureBox Then
-            Dim picBoxControl = DirectCast(control, PictureBox)
             Dim clonePicBox As New PictureBox()
 
             clone = clonePicBox
@@ -99,8 +98,8 @@ Public Class FormMainMenu
         Dim saldoMesLabel As Label = DirectCast(clonedPanel.Controls(3), Label)
         Dim labelIndisponivel As Label = DirectCast(clonedPanel.Controls(0), Label)
         Dim imagemBox As PictureBox = DirectCast(clonedPanel.Controls(5), PictureBox)
-        Dim linhaVermelha As Label = DirectCast(clonedPanel.Controls(2), Label)
-        Dim littlePanel As Label = DirectCast(clonedPanel.Controls(4), Label)
+        Dim tituloSaldoMesLabel As Label = DirectCast(clonedPanel.Controls(2), Label)
+        Dim tituloQtdDiaLabel As Label = DirectCast(clonedPanel.Controls(4), Label)
         Dim hiddenLabel As Label = DirectCast(clonedPanel.Controls(1), Label)
         hiddenLabel.Text = idArtigo
         ' Label9 is hidden in the template, but CloneControl does not copy Visible, so the clone
@@ -149,8 +148,8 @@ Public Class FormMainMenu
             qtdDisponivelLabel.Visible = False
             qtdTotalLabel.Visible = False
             saldoMesLabel.Visible = False
-            linhaVermelha.Visible = False
-            littlePanel.Visible = False
+            tituloSaldoMesLabel.Visible = False
+            tituloQtdDiaLabel.Visible = False
         End If
 
 
@@ -176,14 +175,14 @@ Public Class FormMainMenu
     Private Sub AddClickEventToControls(parentControl As Control)
 
         For Each childControl As Control In parentControl.Controls
-            AddHandler childControl.Click, AddressOf YourClickEventHandler
+            AddHandler childControl.Click, AddressOf ChildClickEventHandler
             If childControl.HasChildren Then
 
                 AddClickEventToControls(childControl)
             End If
         Next
     End Sub
-    Private Sub YourClickEventHandler(sender As Object, e As EventArgs)
+    Private Sub ChildClickEventHandler(sender As Object, e As EventArgs)
         lastActivityTime = DateTime.Now
         CommonClickLogic(sender)
 
@@ -319,7 +318,7 @@ Public Class FormMainMenu
                               ' Integer division gives whole percentages, e.g. row 3 of 8 gives
                               ' 300 \ 8 = 37. The last row always gives 100. With no rows the loop
                               ' never runs, so there is no division by zero.
-                              progressValue = CInt(((i + 1) * 100) \ rowsRetrieved)
+                              progressValue = ((i + 1) * 100) \ rowsRetrieved
                               formLoading.UpdateProgressBar(progressValue)
 
                               ' Lets the loading form repaint between panels.
