@@ -6,24 +6,18 @@ Public Class GestaoStockFunctions
     Private repository As SQLBaseRepository
     Public Sub New()
         repository = New SQLBaseRepository()
-        data = New DataTable
-        ' Replaces the empty table just created with the query result.
         data = getDados()
     End Sub
     ''' <summary>
     ''' Per-slot stock from the view, filtered only by this machine's id.
     ''' </summary>
     Public Function getDados() As DataTable
-        Dim currentDate As Date = Date.Now
-        Dim ano As Integer = currentDate.Year
-        Dim mes As Integer = currentDate.Month
-        Dim dia As Integer = currentDate.Day
         Dim condition As String = "intIdMaquina = @idMaquina"
         Dim parameters = New Dictionary(Of String, Object) From {
             {"idMaquina", GlobalVariables._idMaquina}
             }
-        Dim fields As String = "view_Gest_MovimentosMaquina_StockPorPosicao"
-        Dim result As DataTable = repository.SelectRecords(fields, condition, parameters)
+        Dim tableName As String = "view_Gest_MovimentosMaquina_StockPorPosicao"
+        Dim result As DataTable = repository.SelectRecords(tableName, condition, parameters)
         Return result
     End Function
     ''' <summary>

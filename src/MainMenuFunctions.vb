@@ -71,8 +71,8 @@ Public Class MainMenuFunctions
                 {"mes", mes},
                 {"dia", dia}
             }
-        Dim fields As String = "view_Front_QtdDisponivel"
-        Dim result As DataTable = repository.SelectRecords(fields, condition, parameters)
+        Dim tableName As String = "view_Front_QtdDisponivel"
+        Dim result As DataTable = repository.SelectRecords(tableName, condition, parameters)
         Return result
     End Function
     ''' <summary>
