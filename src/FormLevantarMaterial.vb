@@ -17,13 +17,13 @@ Public Class FormLevantarMaterial
     End Sub
 
     Private Sub StoreValueAndChangeLabelColors(value As String)
-        Dim num04 As String = value.Trim()
-        If num04.Length >= 1 Then
-            txtNum01.Text = num04(0)
+        Dim codigo As String = value.Trim()
+        If codigo.Length >= 1 Then
+            txtNum01.Text = codigo(0)
         Else
         End If
-        If num04.Length >= 2 Then
-            txtNum02.Text = num04(1)
+        If codigo.Length >= 2 Then
+            txtNum02.Text = codigo(1)
             ' OK is enabled only once both digits are entered; the designer also starts it
             ' disabled.
             btnOK.Enabled = True

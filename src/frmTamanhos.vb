@@ -36,25 +36,25 @@ Public Class frmTamanhos
         ' Load the flowLayoutPanel 
         For Each row As DataRow In table.Rows
 
-            Dim btnPagamento As Button = New Button()
+            Dim btnTamanho As Button = New Button()
 
-            btnPagamento.Text = row("strTamanho").ToString()
+            btnTamanho.Text = row("strTamanho").ToString()
 
-            btnPagamento.FlatStyle = FlatStyle.Flat
-            btnPagamento.BackColor = Color.FromArgb(52, 152, 219)
-            btnPagamento.ForeColor = Color.White
-            btnPagamento.Font = New Font("Arial", 10, FontStyle.Bold)
-            btnPagamento.Size = New Size(buttonWidth, buttonHeight)
+            btnTamanho.FlatStyle = FlatStyle.Flat
+            btnTamanho.BackColor = Color.FromArgb(52, 152, 219)
+            btnTamanho.ForeColor = Color.White
+            btnTamanho.Font = New Font("Arial", 10, FontStyle.Bold)
+            btnTamanho.Size = New Size(buttonWidth, buttonHeight)
 
             Dim idTamanho As Integer = Convert.ToInt32(row("intIdTamanho"))
 
             ' Store the corresponding ID in button's Tag property
-            btnPagamento.Tag = idTamanho
+            btnTamanho.Tag = idTamanho
 
             ' Handle the button click event
-            AddHandler btnPagamento.Click, AddressOf Button_Click
+            AddHandler btnTamanho.Click, AddressOf Button_Click
 
-            flpTamanhos.Controls.Add(btnPagamento)
+            flpTamanhos.Controls.Add(btnTamanho)
         Next
 
     End Sub
